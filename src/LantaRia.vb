@@ -202,7 +202,7 @@ Public Class LantaRia
                 xmlBDoc_Details = New XmlDocument
                 xmlBDoc_Details.LoadXml(BillCopy_Details)
             Else
-                Throw New ApplicationException(xmlBillcopyDetails & " - ssp_BillCopyDetail4Print")
+                Throw New ApplicationException(BillCopy_Details & " - ssp_BillCopyDetail4Print")
             End If
             ErrorCheck = "8"
             If StoreCode <> 0 Then
@@ -212,7 +212,7 @@ Public Class LantaRia
                     StoreDetailsDoc = New XmlDocument
                     StoreDetailsDoc.LoadXml(xmlStoreDetails)
                 Else
-                    Throw New ApplicationException(xmlBillcopyDetails & " - ssp_GetStoreDetails4PrintOut")
+                    Throw New ApplicationException(xmlStoreDetails & " - ssp_GetStoreDetails4PrintOut")
                 End If
             End If
             ErrorCheck = "9"
@@ -236,7 +236,7 @@ Public Class LantaRia
                             CustomerInfoDoc = New XmlDocument
                             CustomerInfoDoc.LoadXml(xmlCustomer)
                         Else
-                            Throw New ApplicationException(xmlBillcopyDetails & " - ssp_GetCustomerDetails4PrintOut")
+                            Throw New ApplicationException(xmlCustomer & " - ssp_GetCustomerDetails4PrintOut")
                         End If
                         xmlnode1 = CustomerInfoDoc.DocumentElement.SelectSingleNode("//CustomerDetails/Customer")
                     End If

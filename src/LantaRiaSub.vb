@@ -241,7 +241,7 @@ Public Class LantaRiaSub
                 CustomerCopyDetailInfoDOMDoc = New XmlDocument
                 CustomerCopyDetailInfoDOMDoc.LoadXml(CustomerCopyDetailInfoStr)
             Else
-                Throw New ApplicationException(CustomerCopyHeaderInfoStr + " - ssp_BillCopyDetail4Print")
+                Throw New ApplicationException(CustomerCopyDetailInfoStr + " - ssp_BillCopyDetail4Print")
             End If
             ErrorCheck = "8"
             ' With StoreCode 0, no store details are loaded and StoreDOMDoc stays Nothing. The
@@ -253,7 +253,7 @@ Public Class LantaRiaSub
                     StoreDOMDoc = New XmlDocument
                     StoreDOMDoc.LoadXml(StoreDetailsStr)
                 Else
-                    Throw New ApplicationException(CustomerCopyHeaderInfoStr + " - ssp_GetStoreDetails4PrintOut")
+                    Throw New ApplicationException(StoreDetailsStr + " - ssp_GetStoreDetails4PrintOut")
                 End If
             End If
             ErrorCheck = "12"
@@ -276,7 +276,7 @@ Public Class LantaRiaSub
                         CustomerDOMDoc = New XmlDocument
                         CustomerDOMDoc.LoadXml(CustomerInfoStr)
                     Else
-                        Throw New ApplicationException(CustomerCopyHeaderInfoStr + " - ssp_GetCustomerDetails4PrintOut")
+                        Throw New ApplicationException(CustomerInfoStr + " - ssp_GetCustomerDetails4PrintOut")
                     End If
                     CustomerDetails = CustomerDOMDoc.DocumentElement.SelectSingleNode("//CustomerDetails/Customer")
                 End If
