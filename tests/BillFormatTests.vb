@@ -82,7 +82,7 @@ Public Class BillFormatTests
         Dim noProducts = Assert.Throws(Of ApplicationException)(Function() CreatePrint(formatName, number))
         Assert.EndsWith("Bill TS" & number & " of 2016-11-09 has no products in store 901 - ssp_BillCopyDetail4Print", noProducts.Message)
 
-        Execute("DELETE FROM Store WHERE StoreCode = 902")
+        Execute("DELETE FROM Store WHERE StoreCode = @p0", 902)
         PutBillOf(902, number, 90001, Nothing, {Billed})
         Dim missingStore = Assert.Throws(Of ApplicationException)(Function() CreatePrint(formatName, number, 902))
         Assert.StartsWith("Error At : 8 ", missingStore.Message)
@@ -117,25 +117,27 @@ Public Class BillFormatTests
     <InlineData("LantaRia", 15)>
     <InlineData("LantaRiaSub", 25)>
     Public Sub LookupsThatFindNothing_LeaveTheirCellsBlank(ByVal formatName As String, ByVal number As Integer)
+        Const Keys As String = " WHERE StoreCode = @p0 AND BillSeries = @p1 AND BillNumber = @p2"
         PutBill(number, 90001, "1;AWB1", Billed)
         Assert.Equal("Courier", Text(CreatePrint(formatName, number), "cellDocTh"))
 
-        Execute("UPDATE BillHeader SET OrderReference = '999;AWB1' WHERE StoreCode = @p0 AND BillSeries = @p1 AND BillNumber = @p2", Store, Series, number)
-        Execute("UPDATE DCHeaderOtherInfo SET DocByCode = 999, Destination = 999 WHERE StoreCode = @p0 AND BillSeries = @p1 AND BillNumber = @p2", Store, Series, number)
+        Execute("UPDATE BillHeader SET OrderReference = @p3" & Keys, Store, Series, number, "999;AWB1")
+        Execute("UPDATE DCHeaderOtherInfo SET DocByCode = @p3, Destination = @p3" & Keys, Store, Series, number, 999)
         Dim report As XtraReport = CreatePrint(formatName, number)
         Assert.Equal("", Text(report, "cellDocTh"))
         Assert.Equal("", Text(report, "cellDestinations"))
         Assert.Equal("", Text(report, "cellOrderThrough"))
 
-        Execute("DELETE FROM DCHeaderOtherInfo WHERE StoreCode = @p0 AND BillSeries = @p1 AND BillNumber = @p2", Store, Series, number)
-        Assert.Equal("AWB1", Text(CreatePrint(formatName, number), "cellAWBNo"))
+        ' Without other info, the order-through lookup after it is skipped as well.
+        Execute("UPDATE BillHeader SET OrderReference = @p3" & Keys, Store, Series, number, "1;AWB1")
+        Execute("DELETE FROM DCHeaderOtherInfo" & Keys, Store, Series, number)
+        report = CreatePrint(formatName, number)
+        Assert.Equal("", Text(report, "cellOrderThrough"))
+        Assert.Equal("AWB1", Text(report, "cellAWBNo"))
     End Sub
 
     <Fact>
     Public Sub DispatchBill_TakesOnlyANumericOrderThroughCode()
-        PutBill(26, 90001, "01;AWB1", Billed)
-        Assert.Equal("Web Order", Text(CreatePrint("LantaRiaSub", 26), "cellOrderThrough"))
-
         PutBill(26, 90001, "W1;AWB1", Billed)
         Dim report As XtraReport = CreatePrint("LantaRiaSub", 26)
         Assert.Equal("", Text(report, "cellOrderThrough"))

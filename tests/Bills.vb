@@ -39,21 +39,21 @@ Friend Module Bills
     Friend Sub PutBillOf(ByVal storeCode As Integer, ByVal number As Integer, ByVal customerCode As Object, ByVal orderReference As String, ByVal lines()() As Object)
         Execute("INSERT INTO Store (StoreCode, StoreName, CityName) VALUES (@p0, @p1, @p2) ON CONFLICT DO NOTHING", Store, "Test Store", "Pune")
         Execute("INSERT INTO Customer (CustomerCode, TitleName, CustomerName) VALUES (@p0, @p1, @p2) ON CONFLICT DO NOTHING", 90001, "Ms", "Test Customer")
-        Execute("INSERT INTO OptionGroup VALUES (1, @p0) ON CONFLICT DO NOTHING", "Bill")
+        Execute("INSERT INTO OptionGroup VALUES (@p0, @p1) ON CONFLICT DO NOTHING", 1, "Bill")
         Execute("INSERT INTO OptionParameter VALUES (@p0, @p1) ON CONFLICT DO NOTHING", "BillFormat", "LantaRia")
         Execute("INSERT INTO NumberSeries VALUES (@p0) ON CONFLICT DO NOTHING", Series)
-        Execute("INSERT INTO DocBy VALUES (1, @p0) ON CONFLICT DO NOTHING", "Courier")
-        Execute("INSERT INTO Area VALUES (1, @p0) ON CONFLICT DO NOTHING", "Pune")
-        Execute("INSERT INTO AwarenessSource VALUES (1, @p0) ON CONFLICT DO NOTHING", "Web Order")
+        Execute("INSERT INTO DocBy VALUES (@p0, @p1) ON CONFLICT DO NOTHING", 1, "Courier")
+        Execute("INSERT INTO Area VALUES (@p0, @p1) ON CONFLICT DO NOTHING", 1, "Pune")
+        Execute("INSERT INTO AwarenessSource VALUES (@p0, @p1) ON CONFLICT DO NOTHING", 1, "Web Order")
         For Each table As String In New String() {"BillDetail", "BillHeader", "DCHeaderOtherInfo"}
             Execute("DELETE FROM " & table & " WHERE StoreCode = @p0 AND BillSeries = @p1 AND BillNumber = @p2", storeCode, Series, number)
         Next
-        Execute("INSERT INTO BillHeader VALUES (@p0, @p1, @p2, @p3, @p4, 0.25, @p5, NULL)", storeCode, BillDate, Series, number, customerCode, orderReference)
-        Execute("INSERT INTO DCHeaderOtherInfo VALUES (@p0, @p1, @p2, @p3, 1, 1)", storeCode, BillDate, Series, number)
+        Execute("INSERT INTO BillHeader VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, NULL)", storeCode, BillDate, Series, number, customerCode, 0.25D, orderReference)
+        Execute("INSERT INTO DCHeaderOtherInfo VALUES (@p0, @p1, @p2, @p3, @p4, @p5)", storeCode, BillDate, Series, number, 1, 1)
         For i As Integer = 0 To lines.Length - 1
             Dim amount As Decimal = lines(i)(2)
-            Execute("INSERT INTO BillDetail VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, 1, @p9, 1, @p10, 0.5, @p10)",
-                    storeCode, BillDate, Series, number, i + 1, lines(i)(0), lines(i)(1), "Item " & i, "B" & i, amount + 1, amount)
+            Execute("INSERT INTO BillDetail VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10, @p11, @p12, @p13, @p12)",
+                    storeCode, BillDate, Series, number, i + 1, lines(i)(0), lines(i)(1), "Item " & i, "B" & i, 1, amount + 1, 1D, amount, 0.5D)
         Next
     End Sub
 
