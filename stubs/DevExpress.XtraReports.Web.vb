@@ -30,9 +30,8 @@ Namespace DevExpress.XtraReports.Web
         Private Shared Sub DrawReport(ByVal writer As HtmlTextWriter, ByVal report As XtraReport)
             writer.RenderBeginTag(HtmlTextWriterTag.Div)
             For Each kind As Type In New Type() {GetType(ReportHeaderBand), GetType(GroupHeaderBand), GetType(DetailBand), GetType(ReportFooterBand), GetType(PageFooterBand)}
-                For Each band As Band In report.Bands
-                    If band.GetType() IsNot kind Then
-                    ElseIf kind IsNot GetType(DetailBand) Then
+                For Each band As Band In report.Bands.Where(Function(b) b.GetType() Is kind)
+                    If kind IsNot GetType(DetailBand) Then
                         DrawControl(writer, band, Nothing)
                     ElseIf TypeOf report.DataSource Is DataSet Then
                         For Each row As DataRow In CType(report.DataSource, DataSet).Tables(report.DataMember).Rows

@@ -7,7 +7,11 @@ Imports System.Data.Common
 Namespace Fennoren.Shopaid.Data4Sql
 
     Friend Module Table
-        Friend Function FirstRow(ByVal tableName As String, ByVal filter As String, ByVal con As DbConnection) As DataRow
+        ''' <summary>
+        ''' The first row of the table that the filter selects; when there is none, throws the
+        ''' exception that notFound makes of the message.
+        ''' </summary>
+        Friend Function FirstRow(ByVal tableName As String, ByVal filter As String, ByVal con As DbConnection, ByVal notFound As Func(Of String, Exception)) As DataRow
             Dim rows As New DataTable
             Using cmd As DbCommand = con.CreateCommand()
                 cmd.CommandText = "SELECT * FROM " & tableName & " WHERE " & filter & " LIMIT 1"
@@ -16,37 +20,27 @@ Namespace Fennoren.Shopaid.Data4Sql
                 End Using
             End Using
             If rows.Rows.Count = 0 Then
-                Return Nothing
+                Throw notFound("No " & tableName & " where " & filter)
             End If
             Return rows.Rows(0)
-        End Function
-
-        Friend Function NotFound(ByVal tableName As String, ByVal filter As String) As String
-            Return "No " & tableName & " where " & filter
         End Function
     End Module
 
     Public Class OptionGroup
         Public Sub New(ByVal filter As String, ByVal con As DbConnection)
-            If FirstRow("OptionGroup", filter, con) Is Nothing Then
-                Throw New ApplicationException(NotFound("OptionGroup", filter))
-            End If
+            FirstRow("OptionGroup", filter, con, Function(message) New ApplicationException(message))
         End Sub
     End Class
 
     Public Class OptionParameter
         Public Sub New(ByVal filter As String, ByVal con As DbConnection)
-            If FirstRow("OptionParameter", filter, con) Is Nothing Then
-                Throw New ApplicationException(NotFound("OptionParameter", filter))
-            End If
+            FirstRow("OptionParameter", filter, con, Function(message) New ApplicationException(message))
         End Sub
     End Class
 
     Public Class NumberSeries
         Public Sub New(ByVal filter As String, ByVal con As DbConnection)
-            If FirstRow("NumberSeries", filter, con) Is Nothing Then
-                Throw New ApplicationException(NotFound("NumberSeries", filter))
-            End If
+            FirstRow("NumberSeries", filter, con, Function(message) New ApplicationException(message))
         End Sub
     End Class
 
@@ -55,10 +49,7 @@ Namespace Fennoren.Shopaid.Data4Sql
         Public ReadOnly Property Destination As Integer
 
         Public Sub New(ByVal filter As String, ByVal con As DbConnection)
-            Dim row As DataRow = FirstRow("DCHeaderOtherInfo", filter, con)
-            If row Is Nothing Then
-                Throw New ApplicationException(NotFound("DCHeaderOtherInfo", filter))
-            End If
+            Dim row As DataRow = FirstRow("DCHeaderOtherInfo", filter, con, Function(message) New ApplicationException(message))
             DocByCode = row("DocByCode")
             Destination = row("Destination")
         End Sub
@@ -68,11 +59,7 @@ Namespace Fennoren.Shopaid.Data4Sql
         Public ReadOnly Property DocByName As String
 
         Public Sub New(ByVal filter As String, ByVal con As DbConnection)
-            Dim row As DataRow = FirstRow("DocBy", filter, con)
-            If row Is Nothing Then
-                Throw New DocByNotFoundException(NotFound("DocBy", filter))
-            End If
-            DocByName = row("DocByName")
+            DocByName = FirstRow("DocBy", filter, con, Function(message) New DocByNotFoundException(message))("DocByName")
         End Sub
     End Class
 
@@ -80,11 +67,7 @@ Namespace Fennoren.Shopaid.Data4Sql
         Public ReadOnly Property AreaName As String
 
         Public Sub New(ByVal filter As String, ByVal con As DbConnection)
-            Dim row As DataRow = FirstRow("Area", filter, con)
-            If row Is Nothing Then
-                Throw New AreaNotFoundException(NotFound("Area", filter))
-            End If
-            AreaName = row("AreaName")
+            AreaName = FirstRow("Area", filter, con, Function(message) New AreaNotFoundException(message))("AreaName")
         End Sub
     End Class
 
@@ -92,11 +75,7 @@ Namespace Fennoren.Shopaid.Data4Sql
         Public ReadOnly Property AwarenessSourceDescription As String
 
         Public Sub New(ByVal filter As String, ByVal con As DbConnection)
-            Dim row As DataRow = FirstRow("AwarenessSource", filter, con)
-            If row Is Nothing Then
-                Throw New AwarenessSourceNotFoundException(NotFound("AwarenessSource", filter))
-            End If
-            AwarenessSourceDescription = row("AwarenessSourceDescription")
+            AwarenessSourceDescription = FirstRow("AwarenessSource", filter, con, Function(message) New AwarenessSourceNotFoundException(message))("AwarenessSourceDescription")
         End Sub
     End Class
 
