@@ -551,12 +551,12 @@ Public Class LantaRia
             End If
             ErrorCheck = "56"
 
-            ' When AlphaBatchId is not empty, ProductFullName is replaced, not extended, by a
-            ' line break followed by the batch id.
+            ' When AlphaBatchId is not empty, a line break and the batch id are appended to
+            ' ProductFullName.
             For Cnt = 0 To xmlProductInfo.Tables(0).Rows.Count - 1
 
                 If xmlProductInfo.Tables("Product").Rows(Cnt).Item("AlphaBatchId") <> "" Then
-                    xmlProductInfo.Tables("Product").Rows(Cnt).Item("ProductFullName") = vbCrLf & xmlProductInfo.Tables("Product").Rows(Cnt).Item("AlphaBatchId")
+                    xmlProductInfo.Tables("Product").Rows(Cnt).Item("ProductFullName") = xmlProductInfo.Tables("Product").Rows(Cnt).Item("ProductFullName") & vbCrLf & xmlProductInfo.Tables("Product").Rows(Cnt).Item("AlphaBatchId")
                 End If
 
             Next

@@ -619,9 +619,8 @@ Public Class LantaRiaSub
             For datarowcount = 0 To products.Tables(0).Rows.Count - 1
                 If products.Tables("Product").Rows(datarowcount)("AlphaBatchId") = "" Then
                 Else
-                    ' ProductFullName is replaced by a line break followed by the batch id, so the
-                    ' earlier name is lost for rows that have a batch id.
-                    products.Tables("Product").Rows(datarowcount)("ProductFullName") = ControlChars.NewLine & products.Tables("Product").Rows(datarowcount)("AlphaBatchId")
+                    ' A line break and the batch id are appended to ProductFullName.
+                    products.Tables("Product").Rows(datarowcount)("ProductFullName") = products.Tables("Product").Rows(datarowcount)("ProductFullName") & ControlChars.NewLine & products.Tables("Product").Rows(datarowcount)("AlphaBatchId")
                 End If
             Next datarowcount
 

@@ -22,6 +22,7 @@ Public Class BillFormatTests
         Assert.Equal("Test Store", Text(report, "lblStoreBrandName"))
         Assert.Equal("To" & vbNewLine & "Ms.Test Customer" & vbNewLine, Text(report, "cellCustomerDetails"))
         Assert.Equal({"B0", "B1", "B2"}, Column(report, "AlphaBatchId"))
+        Assert.Equal({"Item 0" & vbCrLf & "B0", "Item 1" & vbCrLf & "B1", "Item 2" & vbCrLf & "B2"}, Column(report, "ProductFullName"))
         Dim dispatchBill As XtraReport = CType(Control(report, "XrSubreport1"), XRSubreport).ReportSource
         Assert.IsType(Of rptLantaRiaSub)(dispatchBill)
         Assert.Equal("TS1", Text(dispatchBill, "cellInvoiceNo"))
@@ -40,6 +41,7 @@ Public Class BillFormatTests
         Assert.Equal("Test Store", Text(report, "lblStoreBrandName"))
         Assert.Equal("To" & vbNewLine & "Ms.Test Customer" & vbNewLine, Text(report, "cellCustomerDetails"))
         Assert.Equal({"B0", "B1", "B2"}, Column(report, "AlphaBatchId"))
+        Assert.Equal({"Item 0" & vbCrLf & "B0", "Item 1" & vbCrLf & "B1", "Item 2" & vbCrLf & "B2"}, Column(report, "ProductFullName"))
     End Sub
 
     <Theory>
