@@ -140,7 +140,7 @@ Public Class LantaRia
         Dim GrossPrice As Double = 0
         Dim MRP As Double = 0
         Dim PDiscountAmt As Double = 0
-        Dim quantity As Integer = 0
+        Dim quantity As Double = 0
         Dim xmlnode As System.Xml.XmlNode
         Dim productNode As Object
 
@@ -281,8 +281,6 @@ Public Class LantaRia
                 ' the first character that is not part of one. For example, "12.5x" adds 12.5.
                 TaxAmount = TaxAmount + Val(productNode.Attributes("TaxAmount").value)
                 TransactionAmount = TransactionAmount + Val(productNode.Attributes("TransactionAmount").value)
-                ' The running quantity is an Integer, so each addition is rounded to a whole
-                ' number before it is stored.
                 quantity = quantity + Val(productNode.Attributes("Quantity").value)
                 GrossPrice = GrossPrice + Val(productNode.Attributes("GrossAmount").value)
                 MRP = MRP + Val(productNode.Attributes("MRP").value)
@@ -499,10 +497,9 @@ Public Class LantaRia
             ' All the other-info lookups share this Try. If the header lookup fails, the doc,
             ' destination and order-source cells are left blank and no error is raised.
             Try
-                ' The BillDate text comes from CStr of a DateTime, so its format follows the
-                ' current thread culture.
+                ' The BillDate text is written as yyyy-MM-dd, whatever the current thread culture.
                 T = New DCHeaderOtherInfo("StoreCode = " & CStr(StoreCode) & " AND BillSeries='" & Replace(Me.Print_TransactionSeries, "'", "''") & _
-                                                              "' AND BillDate='" & CStr(Me.Print_TransactionDate) & _
+                                                              "' AND BillDate='" & Format(Me.Print_TransactionDate, "yyyy-MM-dd") & _
                                                               "' AND BillNumber='" & CStr(Me.Print_TransactionNumber) & "' ", Con)
                 ErrorCheck = "49"
                 ErrorCheck = "50"
@@ -595,7 +592,7 @@ Public Class LantaRia
             ' type and stack trace are not carried into the new exception.
             Throw New ApplicationException("Error At : " & ErrorCheck & "     Error : " & ex.Message)
         Finally
-            If Con.State <> ConnectionState.Closed Then
+            If Con IsNot Nothing AndAlso Con.State <> ConnectionState.Closed Then
                 Con.Close()
             End If
         End Try

@@ -182,7 +182,7 @@ Public Class LantaRiaSub
 
         Dim cellTax, cellGTax, cellTotal, cellGTotal, cellGPrice As Decimal
         Dim ii, cellDisc, cellGDisc, cellPrice, cellGqty, cellMrp, cellGmrp, cellGServicetax, cellServicetax As Double
-        Dim cellQuantity As Integer
+        Dim cellQuantity As Double
         Dim SequenceNo, tmpSq As Integer
         Dim CRNO, CRDesc, cellGRodAmount As String
         Dim cellRodAmount As Double = 0
@@ -316,9 +316,6 @@ Public Class LantaRiaSub
                 ' an empty value gives 0, so malformed amounts do not raise here.
                 cellTax += Val(GridProductRows.Attributes("TaxAmount").value)
                 cellTotal += Val(GridProductRows.Attributes("TransactionAmount").value)
-                ' cellQuantity is an Integer, so each running sum is converted back with banker's
-                ' rounding. For example, quantities 1.5 and 1.5 give 2 after the first step and 4
-                ' after the second, not 3.
                 cellQuantity += Val(GridProductRows.Attributes("Quantity").value())
                 cellPrice += Val(GridProductRows.Attributes("GrossAmount").value())
                 cellMrp += Val(GridProductRows.Attributes("MRP").value())
@@ -559,7 +556,7 @@ Public Class LantaRiaSub
             ' Any failure while reading the extra header info is swallowed. Document-through,
             ' destination and order-through are then left blank, and the bill still prints.
             Try
-                T = New DCHeaderOtherInfo("StoreCode = " & StoreCode & " AND BillSeries='" & Replace(Print_TransactionSeries, "'", "''") & "' AND BillDate='" & Print_TransactionDate & "' AND BillNumber='" & Print_TransactionNumber & "' ", Con)
+                T = New DCHeaderOtherInfo("StoreCode = " & StoreCode & " AND BillSeries='" & Replace(Print_TransactionSeries, "'", "''") & "' AND BillDate='" & Format(Print_TransactionDate, "yyyy-MM-dd") & "' AND BillNumber='" & Print_TransactionNumber & "' ", Con)
                 ErrorCheck = "49"
 
                 ErrorCheck = "50"
@@ -652,7 +649,7 @@ Public Class LantaRiaSub
             Throw New ApplicationException("Error At : " + ErrorCheck + "     Error : " + ex.Message)
         Finally
             ' The connection is closed whether the report was returned or an exception was thrown.
-            If Con.State <> ConnectionState.Closed Then
+            If Con IsNot Nothing AndAlso Con.State <> ConnectionState.Closed Then
                 Con.Close()
             End If
         End Try

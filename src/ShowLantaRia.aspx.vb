@@ -24,6 +24,7 @@ Public Class ShowLantaRia
             End With
         Catch ex As Exception
             msg = ex.Message
+            Response.Write(Server.HtmlEncode(msg))
         End Try
 
     End Sub
