@@ -287,17 +287,17 @@ Public Class LantaRia
                 PDiscountAmt = PDiscountAmt + Val(productNode.Attributes("PDiscountAmt").value)
             Next
             ErrorCheck = "16"
-            CType(report.cellGtax, XRControl).Text = String.Format("{0:F2}", TaxAmount)
-            CType(report.cellGtotal, XRControl).Text = String.Format("{0:F2}", TransactionAmount)
-            CType(report.cellGprice, XRControl).Text = String.Format("{0:F2}", GrossPrice)
-            CType(report.cellGDisc, XRControl).Text = String.Format("{0:F2}", PDiscountAmt)
-            CType(report.cellGMRP, XRControl).Text = String.Format("{0:F2}", MRP)
-            CType(report.cellGqty, XRControl).Text = CType(quantity, String)
-            CType(report.cellGROD, XRControl).Text = CType(xmlnode.Attributes("ROD").Value, String)
+            report.cellGtax.Text = String.Format("{0:F2}", TaxAmount)
+            report.cellGtotal.Text = String.Format("{0:F2}", TransactionAmount)
+            report.cellGprice.Text = String.Format("{0:F2}", GrossPrice)
+            report.cellGDisc.Text = String.Format("{0:F2}", PDiscountAmt)
+            report.cellGMRP.Text = String.Format("{0:F2}", MRP)
+            report.cellGqty.Text = CType(quantity, String)
+            report.cellGROD.Text = xmlnode.Attributes("ROD").Value
             ' The grand total is the summed TransactionAmount rounded to a whole number with
             ' Decimal Math.Round, which rounds halves to even. For example, 10.50 shows as
             ' "10.00" and 11.50 shows as "12.00".
-            CType(report.cellGrandTotalValue, XRControl).Text = String.Format("{0:F2}", Math.Round(TransactionAmount))
+            report.cellGrandTotalValue.Text = String.Format("{0:F2}", Math.Round(TransactionAmount))
             ErrorCheck = "17"
             Dim DCG As New OptionGroup("OptionGroupDescription = 'Bill'", Con)
             ErrorCheck = "18"
@@ -311,9 +311,9 @@ Public Class LantaRia
             ' The brand name falls back to StoreName when it is missing or blank. In that case
             ' StoreName must be present.
             If StoreDetailsNode.Attributes("StoreBrandName") IsNot Nothing AndAlso Trim(StoreDetailsNode.Attributes("StoreBrandName").Value) <> "" Then
-                CType(report.lblStoreBrandName, XRControl).Text = (StoreDetailsNode.Attributes("StoreBrandName").Value)
+                report.lblStoreBrandName.Text = (StoreDetailsNode.Attributes("StoreBrandName").Value)
             Else
-                CType(report.lblStoreBrandName, XRControl).Text = (StoreDetailsNode.Attributes("StoreName").Value)
+                report.lblStoreBrandName.Text = (StoreDetailsNode.Attributes("StoreName").Value)
             End If
             ErrorCheck = "21"
             report.picLogo.ImageUrl = "/shopaid/logo/JDC.jpg"
@@ -323,7 +323,7 @@ Public Class LantaRia
                     ' Address1 replaces the label's text, and the later parts append to it. If
                     ' Address1 is missing or blank, the label's design-time text stays ahead
                     ' of the other parts.
-                    CType(report.lblStoreAddress, XRControl).Text = (StoreDetailsNode.Attributes("Address1").Value) & ", "
+                    report.lblStoreAddress.Text = (StoreDetailsNode.Attributes("Address1").Value) & ", "
                 End If
             End If
             ErrorCheck = "23"
@@ -331,19 +331,19 @@ Public Class LantaRia
                 If (Trim(StoreDetailsNode.Attributes("Address2").Value)) <> "" Then
                     ' Address2 ends the first address line. Address3 and the city share the
                     ' next line, and the pin code closes that line with " - pin".
-                    CType(report.lblStoreAddress, XRControl).Text = CType(report.lblStoreAddress, XRControl).Text & (StoreDetailsNode.Attributes("Address2").Value) & vbNewLine
+                    report.lblStoreAddress.Text = report.lblStoreAddress.Text & (StoreDetailsNode.Attributes("Address2").Value) & vbNewLine
                 End If
             End If
             ErrorCheck = "24"
             If (StoreDetailsNode.Attributes("Address3")) IsNot Nothing Then
                 If (Trim(StoreDetailsNode.Attributes("Address3").Value)) <> "" Then
-                    CType(report.lblStoreAddress, XRControl).Text = CType(report.lblStoreAddress, XRControl).Text & (StoreDetailsNode.Attributes("Address3").Value) & ", "
+                    report.lblStoreAddress.Text = report.lblStoreAddress.Text & (StoreDetailsNode.Attributes("Address3").Value) & ", "
                 End If
             End If
             ErrorCheck = "25"
             If (StoreDetailsNode.Attributes("CityName")) IsNot Nothing Then
                 If (Trim(StoreDetailsNode.Attributes("CityName").Value)) <> "" Then
-                    CType(report.lblStoreAddress, XRControl).Text = CType(report.lblStoreAddress, XRControl).Text & (StoreDetailsNode.Attributes("CityName").Value)
+                    report.lblStoreAddress.Text = report.lblStoreAddress.Text & (StoreDetailsNode.Attributes("CityName").Value)
                 End If
             End If
             ErrorCheck = "26"
@@ -351,37 +351,37 @@ Public Class LantaRia
                 If (Trim(StoreDetailsNode.Attributes("Pincode").Value)) <> "" Then
                     ' The pin code is appended even when the city is blank. It then starts
                     ' with " - ".
-                    CType(report.lblStoreAddress, XRControl).Text = CType(report.lblStoreAddress, XRControl).Text & " - " & (StoreDetailsNode.Attributes("Pincode").Value) & vbNewLine
+                    report.lblStoreAddress.Text = report.lblStoreAddress.Text & " - " & (StoreDetailsNode.Attributes("Pincode").Value) & vbNewLine
                 End If
             End If
             ErrorCheck = "27"
             If (StoreDetailsNode.Attributes("LandLine")) IsNot Nothing Then
                 If (Trim(StoreDetailsNode.Attributes("LandLine").Value)) <> "" Then
-                    CType(report.lblStoreAddress, XRControl).Text = CType(report.lblStoreAddress, XRControl).Text & "Phone : " & (StoreDetailsNode.Attributes("LandLine").Value)
+                    report.lblStoreAddress.Text = report.lblStoreAddress.Text & "Phone : " & (StoreDetailsNode.Attributes("LandLine").Value)
                 End If
             End If
             ErrorCheck = "28"
             If (StoreDetailsNode.Attributes("Fax")) IsNot Nothing Then
                 If (Trim(StoreDetailsNode.Attributes("Fax").Value)) <> "" Then
-                    CType(report.lblStoreAddress, XRControl).Text = CType(report.lblStoreAddress, XRControl).Text & "  Fax : " & (StoreDetailsNode.Attributes("Fax").Value) & vbNewLine
+                    report.lblStoreAddress.Text = report.lblStoreAddress.Text & "  Fax : " & (StoreDetailsNode.Attributes("Fax").Value) & vbNewLine
                 End If
             End If
             ErrorCheck = "29"
             If (StoreDetailsNode.Attributes("Email")) IsNot Nothing Then
                 If (Trim(StoreDetailsNode.Attributes("Email").Value)) <> "" Then
-                    CType(report.lblStoreAddress, XRControl).Text = CType(report.lblStoreAddress, XRControl).Text & "EMail  :" & (StoreDetailsNode.Attributes("Email").Value) & vbNewLine
+                    report.lblStoreAddress.Text = report.lblStoreAddress.Text & "EMail  :" & (StoreDetailsNode.Attributes("Email").Value) & vbNewLine
                 End If
             End If
             ErrorCheck = "30"
             If (StoreDetailsNode.Attributes("TINNumber")) IsNot Nothing Then
                 If (Trim(StoreDetailsNode.Attributes("TINNumber").Value)) <> "" Then
-                    CType(report.lblStoreAddress, XRControl).Text = CType(report.lblStoreAddress, XRControl).Text & "TIN Number: " & (StoreDetailsNode.Attributes("TINNumber").Value)
+                    report.lblStoreAddress.Text = report.lblStoreAddress.Text & "TIN Number: " & (StoreDetailsNode.Attributes("TINNumber").Value)
                 End If
             End If
             ErrorCheck = "31"
             If (StoreDetailsNode.Attributes("CSTNumber")) IsNot Nothing Then
                 If (Trim(StoreDetailsNode.Attributes("CSTNumber").Value)) <> "" Then
-                    CType(report.lblStoreAddress, XRControl).Text = CType(report.lblStoreAddress, XRControl).Text & ",CST Number: " & (StoreDetailsNode.Attributes("CSTNumber").Value)
+                    report.lblStoreAddress.Text = report.lblStoreAddress.Text & ",CST Number: " & (StoreDetailsNode.Attributes("CSTNumber").Value)
                 End If
             End If
 
@@ -391,66 +391,66 @@ Public Class LantaRia
             If CustCode <> 0 Then
                 ErrorCheck = "33"
                 ' "To" starts the block and replaces any earlier text in the cell.
-                CType(report.cellCustomerDetails, XRControl).Text = "To" & vbNewLine
+                report.cellCustomerDetails.Text = "To" & vbNewLine
                 If (xmlnode1.Attributes("TitleName")) IsNot Nothing Then
                     If (Trim(xmlnode1.Attributes("TitleName").Value)) <> "" Then
-                        CType(report.cellCustomerDetails, XRControl).Text = CType(report.cellCustomerDetails, XRControl).Text & (xmlnode1.Attributes("TitleName").Value + ".")
+                        report.cellCustomerDetails.Text = report.cellCustomerDetails.Text & (xmlnode1.Attributes("TitleName").Value + ".")
                     End If
                 End If
                 ErrorCheck = "34"
                 If (xmlnode1.Attributes("CustomerName")) IsNot Nothing Then
                     If (Trim(xmlnode1.Attributes("CustomerName").Value)) <> "" Then
-                        CType(report.cellCustomerDetails, XRControl).Text = CType(report.cellCustomerDetails, XRControl).Text & (xmlnode1.Attributes("CustomerName").Value) & vbNewLine
+                        report.cellCustomerDetails.Text = report.cellCustomerDetails.Text & (xmlnode1.Attributes("CustomerName").Value) & vbNewLine
                     End If
                 End If
                 ErrorCheck = "35"
                 If (xmlnode1.Attributes("CAAddress1")) IsNot Nothing Then
                     If (Trim(xmlnode1.Attributes("CAAddress1").Value)) <> "" Then
-                        CType(report.cellCustomerDetails, XRControl).Text = CType(report.cellCustomerDetails, XRControl).Text & (xmlnode1.Attributes("CAAddress1").Value) & vbNewLine
+                        report.cellCustomerDetails.Text = report.cellCustomerDetails.Text & (xmlnode1.Attributes("CAAddress1").Value) & vbNewLine
                     End If
                 End If
                 ErrorCheck = "36"
                 If (xmlnode1.Attributes("CAAddress2")) IsNot Nothing Then
                     If (Trim(xmlnode1.Attributes("CAAddress2").Value)) <> "" Then
-                        CType(report.cellCustomerDetails, XRControl).Text = CType(report.cellCustomerDetails, XRControl).Text & (xmlnode1.Attributes("CAAddress2").Value) & vbNewLine
+                        report.cellCustomerDetails.Text = report.cellCustomerDetails.Text & (xmlnode1.Attributes("CAAddress2").Value) & vbNewLine
                     End If
                 End If
                 ErrorCheck = "37"
                 If (xmlnode1.Attributes("CAAddress3")) IsNot Nothing Then
                     If (Trim(xmlnode1.Attributes("CAAddress3").Value)) <> "" Then
-                        CType(report.cellCustomerDetails, XRControl).Text = CType(report.cellCustomerDetails, XRControl).Text & (xmlnode1.Attributes("CAAddress3").Value) & vbNewLine
+                        report.cellCustomerDetails.Text = report.cellCustomerDetails.Text & (xmlnode1.Attributes("CAAddress3").Value) & vbNewLine
                     End If
                 End If
                 ErrorCheck = "38"
                 If (xmlnode1.Attributes("CACityName")) IsNot Nothing Then
                     If (Trim(xmlnode1.Attributes("CACityName").Value)) <> "" Then
-                        CType(report.cellCustomerDetails, XRControl).Text = CType(report.cellCustomerDetails, XRControl).Text & (xmlnode1.Attributes("CACityName").Value)
+                        report.cellCustomerDetails.Text = report.cellCustomerDetails.Text & (xmlnode1.Attributes("CACityName").Value)
                         ErrorCheck = "39"
                         ' The pin code is shown only when a city is shown. The city line
                         ' always ends with a new line.
                         If xmlnode1.Attributes("CAPinCode") IsNot Nothing AndAlso Trim(xmlnode1.Attributes("CAPinCode").Value) <> "" Then
-                            CType(report.cellCustomerDetails, XRControl).Text = CType(report.cellCustomerDetails, XRControl).Text & " - " & (xmlnode1.Attributes("CAPinCode").Value) & vbNewLine
+                            report.cellCustomerDetails.Text = report.cellCustomerDetails.Text & " - " & (xmlnode1.Attributes("CAPinCode").Value) & vbNewLine
                         Else
-                            CType(report.cellCustomerDetails, XRControl).Text = CType(report.cellCustomerDetails, XRControl).Text & vbNewLine
+                            report.cellCustomerDetails.Text = report.cellCustomerDetails.Text & vbNewLine
                         End If
                         ErrorCheck = "40"
                     End If
                 End If
                 If (xmlnode1.Attributes("CALandLine")) IsNot Nothing Then
                     If (Trim(xmlnode1.Attributes("CALandLine").Value)) <> "" Then
-                        CType(report.cellCustomerDetails, XRControl).Text = CType(report.cellCustomerDetails, XRControl).Text & "Phone : " & (xmlnode1.Attributes("CALandLine").Value) & vbNewLine
+                        report.cellCustomerDetails.Text = report.cellCustomerDetails.Text & "Phone : " & (xmlnode1.Attributes("CALandLine").Value) & vbNewLine
                     End If
                 End If
                 ErrorCheck = "41"
                 If (xmlnode1.Attributes("CAMobile")) IsNot Nothing Then
                     If (Trim(xmlnode1.Attributes("CAMobile").Value)) <> "" Then
-                        CType(report.cellCustomerDetails, XRControl).Text = CType(report.cellCustomerDetails, XRControl).Text & "Mobile : " & (xmlnode1.Attributes("CAMobile").Value) & vbNewLine
+                        report.cellCustomerDetails.Text = report.cellCustomerDetails.Text & "Mobile : " & (xmlnode1.Attributes("CAMobile").Value) & vbNewLine
                     End If
                 End If
                 ErrorCheck = "42"
                 If (xmlnode1.Attributes("CAEmail")) IsNot Nothing Then
                     If (Trim(xmlnode1.Attributes("CAEmail").Value)) <> "" Then
-                        CType(report.cellCustomerDetails, XRControl).Text = CType(report.cellCustomerDetails, XRControl).Text & "Email : " & (xmlnode1.Attributes("CAEmail").Value) & vbNewLine
+                        report.cellCustomerDetails.Text = report.cellCustomerDetails.Text & "Email : " & (xmlnode1.Attributes("CAEmail").Value) & vbNewLine
                     End If
                 End If
             End If
@@ -459,7 +459,7 @@ Public Class LantaRia
             PrecisionForTrans = Helper.GetPrecision4Trans
             PrecisionForReports = Helper.GetPrecision4Reports
             ErrorCheck = "44"
-            CType(report.cellInvoiceNo, XRControl).Text = InvoiceNo
+            report.cellInvoiceNo.Text = InvoiceNo
             ErrorCheck = "45"
             Dim strAlphaAwbNo As String = ""
             Dim alphaAwbNo As String = ""
@@ -483,7 +483,7 @@ Public Class LantaRia
                     If arralphawbno.Length > 1 Then
                         alphaAwbNo = arralphawbno(0)
                         AWBNo = arralphawbno(1)
-                        CType(report.cellAWBNo, XRControl).Text = AWBNo
+                        report.cellAWBNo.Text = AWBNo
                     End If
                 End If
             Catch aegt As Exception
@@ -492,7 +492,7 @@ Public Class LantaRia
             ErrorCheck = "47"
             ' The date format is fixed, so the printed date does not follow the current
             ' culture.
-            CType(report.cellDate, XRControl).Text = Format(Print_TransactionDate, "dd.MM.yyyy")
+            report.cellDate.Text = Format(Print_TransactionDate, "dd.MM.yyyy")
             ErrorCheck = "48"
             ' All the other-info lookups share this Try. If the header lookup fails, the doc,
             ' destination and order-source cells are left blank and no error is raised.
@@ -510,7 +510,7 @@ Public Class LantaRia
                 If (T.DocByCode <> 0) Then
                     Try
                         Dim DocType As New DocBy("DocByCode=" & CStr(T.DocByCode), Con)
-                        CType(report.cellDocTh, XRControl).Text = DocType.DocByName
+                        report.cellDocTh.Text = DocType.DocByName
                     Catch ed As DocByNotFoundException
                     Catch ex As Exception
                     End Try
@@ -519,7 +519,7 @@ Public Class LantaRia
                 If T.Destination <> 0 Then
                     Try
                         Dim ObjDestination As New Area("AreaCode=" & CStr(T.Destination), Con)
-                        CType(report.cellDestinations, XRControl).Text = ObjDestination.AreaName
+                        report.cellDestinations.Text = ObjDestination.AreaName
                     Catch ehn As AreaNotFoundException
                     Catch ex As Exception
                     End Try
@@ -530,7 +530,7 @@ Public Class LantaRia
                         ' The source code is quoted after its single quotes are doubled,
                         ' because it is text taken from OrderReference.
                         Dim myAwarenessSource As New AwarenessSource("AwarenessSourceCode='" & Replace(alphaAwbNo, "'", "''") & "'", Con)
-                        CType(report.cellOrderThrough, XRControl).Text = myAwarenessSource.AwarenessSourceDescription
+                        report.cellOrderThrough.Text = myAwarenessSource.AwarenessSourceDescription
                     Catch ecd As AwarenessSourceNotFoundException
                     Catch ex As Exception
                     End Try
@@ -543,7 +543,7 @@ Public Class LantaRia
 
             If xmlnode.Attributes("AdditionalInformation") IsNot Nothing Then
                 If Trim(xmlnode.Attributes("AdditionalInformation").Value) <> "" Then
-                    CType(report.cellAddInfo, XRControl).Text = xmlnode.Attributes("AdditionalInformation").Value
+                    report.cellAddInfo.Text = xmlnode.Attributes("AdditionalInformation").Value
                 End If
             End If
             ErrorCheck = "56"
@@ -567,18 +567,18 @@ Public Class LantaRia
             report.DataSource = xmlProductInfo
             report.DataMember = "Product"
             ErrorCheck = "59"
-            CType(report.cellSno, XRControl).DataBindings.Add("Text", xmlProductInfo, "Product.SNo")
-            CType(report.cellGoods, XRControl).DataBindings.Add("Text", xmlProductInfo, "Product.AlphaBatchID")
+            report.cellSno.DataBindings.Add("Text", xmlProductInfo, "Product.SNo")
+            report.cellGoods.DataBindings.Add("Text", xmlProductInfo, "Product.AlphaBatchID")
 
-            CType(report.cellDisc, XRControl).DataBindings.Add("Text", xmlProductInfo, "Product.PDiscountAmt")
-            CType(report.cellMRP, XRControl).DataBindings.Add("Text", xmlProductInfo, "Product.MRP")
-            CType(report.cellQuantity, XRControl).DataBindings.Add("Text", xmlProductInfo, "Product.Quantity")
+            report.cellDisc.DataBindings.Add("Text", xmlProductInfo, "Product.PDiscountAmt")
+            report.cellMRP.DataBindings.Add("Text", xmlProductInfo, "Product.MRP")
+            report.cellQuantity.DataBindings.Add("Text", xmlProductInfo, "Product.Quantity")
 
             ' Only the amount cells use the report precision format. SNo, discount, MRP and
             ' quantity show the raw column text.
-            CType(report.cellPrice, XRControl).DataBindings.Add("Text", xmlProductInfo, "Product.GrossAmount", PrecisionForReports)
-            CType(report.cellTax, XRControl).DataBindings.Add("Text", xmlProductInfo, "Product.TaxAmount", PrecisionForReports)
-            CType(report.celltotal, XRControl).DataBindings.Add("Text", xmlProductInfo, "Product.TransactionAmount", PrecisionForReports)
+            report.cellPrice.DataBindings.Add("Text", xmlProductInfo, "Product.GrossAmount", PrecisionForReports)
+            report.cellTax.DataBindings.Add("Text", xmlProductInfo, "Product.TaxAmount", PrecisionForReports)
+            report.celltotal.DataBindings.Add("Text", xmlProductInfo, "Product.TransactionAmount", PrecisionForReports)
 
             'For PDF Printing -START
             report.XrSubreport1.ReportSource = report3
