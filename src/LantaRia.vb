@@ -97,10 +97,7 @@ Public Class LantaRia
     ''' These fields hold state for a single call, such as the connection, parameters and step
     ''' marker. One instance must not run CreatePrint on two threads at once.
     ''' </summary>
-    Private PrintResult As String = "1"
     Dim Con As DbConnection
-    Dim Cmd As DbCommand
-    Dim ParentFolderName As System.String
     Dim ParamTable As Hashtable
     Dim Cnt As Integer
     Dim T As DCHeaderOtherInfo
@@ -115,16 +112,12 @@ Public Class LantaRia
         Dim InvoiceNo, CustCode As System.String
         Dim xmlBillcopyDetails As System.String
         Dim xmlCustomer As System.String
-        Dim CustomerDetails As System.String = ""
 
         Dim CustomerInfoDoc As XmlDocument
         Dim xmlStoreDetails As System.String
         Dim StoreDetailsDoc As XmlDocument
-        Dim XBDoc_Details As New XmlDocument
         Dim xmlBDoc_Header As XmlDocument
         Dim xmlBDoc_Details As XmlDocument
-        Dim y As Double
-        Dim rodAmount As Decimal
         Dim nd As System.Xml.XmlNodeList
         Dim JDoc As New LantaRiaSub
         Dim rowFromXml As System.Data.DataRow
@@ -132,7 +125,6 @@ Public Class LantaRia
         Dim report3 As DevExpress.XtraReports.UI.XtraReport
         Dim TaxAmount As Decimal = 0
         Dim TransactionAmount As Decimal = 0
-        Dim sno As Integer = 65 'this sno starts with letter A
         Dim lastsno As Integer
         Dim secondindex As Integer
         Dim AWBNo As String
@@ -250,7 +242,6 @@ Public Class LantaRia
             Dim xmlProductInfo As New DataSet("Products")
             xmlProductInfo.ReadXml(xmlResult)
             ErrorCheck = "13"
-            y = xmlProductInfo.Tables(0).Rows.Count
 
             ' This numbers sub-items under their billed item. A billed row keeps its SNo and
             ' resets the counter. Each following non-billed row becomes "SNo.n". For example,
@@ -501,9 +492,6 @@ Public Class LantaRia
                 T = New DCHeaderOtherInfo("StoreCode = " & CStr(StoreCode) & " AND BillSeries='" & Replace(Me.Print_TransactionSeries, "'", "''") & _
                                                               "' AND BillDate='" & Format(Me.Print_TransactionDate, "yyyy-MM-dd") & _
                                                               "' AND BillNumber='" & CStr(Me.Print_TransactionNumber) & "' ", Con)
-                ErrorCheck = "49"
-                ErrorCheck = "50"
-                ErrorCheck = "51"
                 ErrorCheck = "52"
                 ' A zero code means no value, and the lookup is skipped. Each lookup below
                 ' catches its own errors, so one missing code does not stop the others.

@@ -105,10 +105,7 @@ Public Class LantaRiaSub
         End Set
     End Property
 
-    Private PrintResult As String = "1"
     Private Con As DbConnection
-    Private Cmd As DbCommand
-    Private ParentFolderName As String
     Private ParamTable As Hashtable
     Private T As DCHeaderOtherInfo
     Private ErrorCheck As String
@@ -118,42 +115,14 @@ Public Class LantaRiaSub
     ''' Any failure is rethrown as an ApplicationException that carries the last ErrorCheck stage.
     ''' </summary>
     Function CreatePrint() As Object Implements Fennoren.Shopaid.Interfaces.IBillPrint.CreatePrint
-        Dim DeliveryMode As String = ""
-        Dim ToCacode As String
         Dim CustomerCode As String
         Dim CustomerDetails As XmlNode
         Dim CustomerDOMDoc As XmlDocument
         Dim CustomerInfoStr As String
-        Dim DTDoc As XmlDocument = New XmlDocument
-        Dim DTStr As String
 
-        Dim DocByName As String = ""
-        Dim DestinationName As String
-        Dim StoreAddrName As String
-        Dim AWBNo As String
-        Dim AWBSource As String
-
-        Dim FullSeriesLength As Integer = 65
-
-        Dim xsrReturn As Object
-        Dim SNo As Integer
         Dim tmpSNo As Integer
-        Dim Dstr As String
-        Dim dtpath As String
         Dim FS As String
 
-        Dim Base_BillSection As String
-        Dim Base_DocByCode As String
-        Dim Base_Destination As String
-        Dim Base_Payments As String
-        Dim Base_AwarenessSource As String
-
-        Dim SNGSettings As XmlNode
-        Dim DTPRodlevel As XmlNode
-        Dim SPATH As XmlNode
-
-        Dim needdt As Decimal = 0.0
-        Dim rrr As Decimal = 0.0
         Dim CustomerCopyHeaderInfoStr As String
         Dim CustomerCopyHeaderInfoDOMDoc As XmlDocument
 
@@ -164,28 +133,23 @@ Public Class LantaRiaSub
         Dim products As DataSet
         Dim reader As StringReader
         Dim ProductRows As DataRow
-        Dim TransactionOtherInfoValue, SecondLineHeaderInfoValue, StoreDetailsStr As String
+        Dim StoreDetailsStr As String
         Dim StoreDOMDoc As XmlDocument
-        Dim tt As Double
 
-        Dim StoreAddress, OrderReference, Destinations, OrderThrough As String
         Dim CustomerCopyHeaderInfoSection As XmlNode
         Dim StoreNode As XmlNode
         Dim TransactionPrecision As String
         Dim ReportPrecision As String
-        Dim Series, tmpDocByName As String
         Dim MyNSObj As NumberSeries
         Dim OG_BillFormat As OptionGroup
         Dim OP_BillFormat As OptionParameter
         Dim OrdRef() As String
-        Dim strAwarenessSourceCode, strAWBNo, cellAWBNo, OrderReferenceNo As String
+        Dim strAwarenessSourceCode, strAWBNo, OrderReferenceNo As String
 
-        Dim cellTax, cellGTax, cellTotal, cellGTotal, cellGPrice As Decimal
-        Dim ii, cellDisc, cellGDisc, cellPrice, cellGqty, cellMrp, cellGmrp, cellGServicetax, cellServicetax As Double
+        Dim cellTax, cellTotal As Decimal
+        Dim cellDisc, cellPrice, cellMrp As Double
         Dim cellQuantity As Double
-        Dim SequenceNo, tmpSq As Integer
-        Dim CRNO, CRDesc, cellGRodAmount As String
-        Dim cellRodAmount As Double = 0
+        Dim tmpSq As Integer
 
         Try
 
@@ -219,8 +183,6 @@ Public Class LantaRiaSub
             ' The same parameter table and the argument 2 are passed to both the header call and
             ' the detail call, so both read the same bill.
             CustomerCopyHeaderInfoStr = BillPrintHelper.GetBillCopyHeader4Print(Con, ParamTable, 2)
-
-            ErrorCheck = "4"
 
             ErrorCheck = "5"
 
@@ -256,7 +218,6 @@ Public Class LantaRiaSub
                     Throw New ApplicationException(StoreDetailsStr + " - ssp_GetStoreDetails4PrintOut")
                 End If
             End If
-            ErrorCheck = "12"
             ErrorCheck = "9"
             StoreNode = StoreDOMDoc.DocumentElement.SelectSingleNode("//StoreDetails/Store")
             ErrorCheck = "10"
@@ -290,7 +251,6 @@ Public Class LantaRiaSub
             products.ReadXml(reader)
 
             ErrorCheck = "13"
-            tt = products.Tables(0).Rows.Count()
             ' Billed rows keep their own SNo. Each non-billed row after them is renumbered under
             ' the last billed row. For example, billed SNo 3 followed by two non-billed rows gives
             ' "3", "3.1" and "3.2". This depends on the row order from the detail XML. Non-billed
@@ -557,11 +517,6 @@ Public Class LantaRiaSub
             ' destination and order-through are then left blank, and the bill still prints.
             Try
                 T = New DCHeaderOtherInfo("StoreCode = " & StoreCode & " AND BillSeries='" & Replace(Print_TransactionSeries, "'", "''") & "' AND BillDate='" & Format(Print_TransactionDate, "yyyy-MM-dd") & "' AND BillNumber='" & Print_TransactionNumber & "' ", Con)
-                ErrorCheck = "49"
-
-                ErrorCheck = "50"
-
-                ErrorCheck = "51"
                 ErrorCheck = "52"
 
                 ' A code of 0 means none is set. A lookup that is not found, or any other error,
