@@ -100,7 +100,7 @@ Public Class LantaRia
     Dim Con As DbConnection
     Dim ParamTable As Hashtable
     Dim Cnt As Integer
-    Dim T As DCHeaderOtherInfo
+    Dim OtherInfo As DCHeaderOtherInfo
     Dim ErrorCheck As String
     ''' <summary>
     ''' Returns an rptLantaRia bound to the bill's product rows, with totals, store and customer
@@ -110,7 +110,7 @@ Public Class LantaRia
     Public Function CreatePrint() As Object Implements IBillPrint.CreatePrint
         Dim BillCopy_Details As System.String = ""
         Dim InvoiceNo, CustCode As System.String
-        Dim xmlBillcopyDetails As System.String
+        Dim xmlBillCopyHeader As System.String
         Dim xmlCustomer As System.String
 
         Dim CustomerInfoDoc As XmlDocument
@@ -118,22 +118,22 @@ Public Class LantaRia
         Dim StoreDetailsDoc As XmlDocument
         Dim xmlBDoc_Header As XmlDocument
         Dim xmlBDoc_Details As XmlDocument
-        Dim nd As System.Xml.XmlNodeList
-        Dim JDoc As New LantaRiaSub
+        Dim ProductNodes As System.Xml.XmlNodeList
+        Dim DispatchBill As New LantaRiaSub
         Dim rowFromXml As System.Data.DataRow
         Dim report As rptLantaRia
-        Dim report3 As DevExpress.XtraReports.UI.XtraReport
+        Dim DispatchReport As DevExpress.XtraReports.UI.XtraReport
         Dim TaxAmount As Decimal = 0
         Dim TransactionAmount As Decimal = 0
         Dim lastsno As Integer
         Dim secondindex As Integer
         Dim AWBNo As String
-        Dim xmlnode1 As System.Xml.XmlNode
+        Dim CustomerNode As System.Xml.XmlNode
         Dim GrossPrice As Double = 0
         Dim MRP As Double = 0
         Dim PDiscountAmt As Double = 0
         Dim quantity As Double = 0
-        Dim xmlnode As System.Xml.XmlNode
+        Dim HeaderNode As System.Xml.XmlNode
         Dim productNode As Object
 
         Try
@@ -161,17 +161,17 @@ Public Class LantaRia
             ' separator. For example, series "AB" and number 123 give "AB123".
             InvoiceNo = Print_TransactionSeries & CStr(Print_TransactionNumber)
 
-            xmlBillcopyDetails = BillPrintHelper.GetBillCopyHeader4Print(Con, ParamTable, 2)
+            xmlBillCopyHeader = BillPrintHelper.GetBillCopyHeader4Print(Con, ParamTable, 2)
             ErrorCheck = "4"
             'For PDF Printing -START
             Try
-                JDoc.StoreCode = Me.StoreCode
-                JDoc.TransactionDate = Print_TransactionDate
-                JDoc.TransactionNumber = Print_TransactionNumber
-                JDoc.TransactionSeries = Print_TransactionSeries
-                ' The subreport is built in its own Try. If it fails, report3 stays Nothing
+                DispatchBill.StoreCode = Me.StoreCode
+                DispatchBill.TransactionDate = Print_TransactionDate
+                DispatchBill.TransactionNumber = Print_TransactionNumber
+                DispatchBill.TransactionSeries = Print_TransactionSeries
+                ' The subreport is built in its own Try. If it fails, DispatchReport stays Nothing
                 ' and the invoice is still produced without the subreport's content.
-                report3 = JDoc.CreatePrint
+                DispatchReport = DispatchBill.CreatePrint
             Catch ex As Exception
 
             End Try
@@ -183,11 +183,11 @@ Public Class LantaRia
             ErrorCheck = "6"
             ' A procedure result without the <BillInfo> root is treated as error text and
             ' raised with the procedure name appended.
-            If xmlBillcopyDetails.Contains("<BillInfo>") = True Then
+            If xmlBillCopyHeader.Contains("<BillInfo>") = True Then
                 xmlBDoc_Header = New XmlDocument
-                xmlBDoc_Header.LoadXml(xmlBillcopyDetails)
+                xmlBDoc_Header.LoadXml(xmlBillCopyHeader)
             Else
-                Throw New ApplicationException(xmlBillcopyDetails & " - ssp_BillCopyHeader4Print")
+                Throw New ApplicationException(xmlBillCopyHeader & " - ssp_BillCopyHeader4Print")
             End If
             ErrorCheck = "7"
             If BillCopy_Details.Contains("<BillInfo>") = True Then
@@ -215,13 +215,13 @@ Public Class LantaRia
             ' The header node supplies CustomerCode, ROD, OrderReference and
             ' AdditionalInformation. ROD is read without a presence check, so it must be
             ' present.
-            xmlnode = xmlBDoc_Header.DocumentElement.SelectSingleNode("//BillInfo/BillHeader")
+            HeaderNode = xmlBDoc_Header.DocumentElement.SelectSingleNode("//BillInfo/BillHeader")
             ErrorCheck = "11"
             ' Customer details are fetched only when CustomerCode exists and is not blank.
-            ' Otherwise xmlnode1 stays Nothing.
-            If xmlnode.Attributes("CustomerCode") IsNot Nothing Then
-                If (Trim(xmlnode.Attributes("CustomerCode").Value)) <> "" Then
-                    CustCode = xmlnode.Attributes("CustomerCode").Value
+            ' Otherwise CustomerNode stays Nothing.
+            If HeaderNode.Attributes("CustomerCode") IsNot Nothing Then
+                If (Trim(HeaderNode.Attributes("CustomerCode").Value)) <> "" Then
+                    CustCode = HeaderNode.Attributes("CustomerCode").Value
                     If (CustCode <> "" And CustCode <> 0 And CustCode IsNot Nothing) Then
                         xmlCustomer = Helper.GetResult4StoredProcedure("ssp_GetCustomerDetails4PrintOut", CustCode)
                         If xmlCustomer.Contains("<CustomerDetails>") = True Then
@@ -230,7 +230,7 @@ Public Class LantaRia
                         Else
                             Throw New ApplicationException(xmlCustomer & " - ssp_GetCustomerDetails4PrintOut")
                         End If
-                        xmlnode1 = CustomerInfoDoc.DocumentElement.SelectSingleNode("//CustomerDetails/Customer")
+                        CustomerNode = CustomerInfoDoc.DocumentElement.SelectSingleNode("//CustomerDetails/Customer")
                     End If
                 End If
             End If
@@ -238,9 +238,9 @@ Public Class LantaRia
             ' The detail XML is read a second time into a DataSet with inferred tables.
             ' Tables(0) must be the "Product" table, because later steps use both names for
             ' the same rows.
-            Dim xmlResult As New IO.StringReader(BillCopy_Details)
+            Dim reader As New IO.StringReader(BillCopy_Details)
             Dim xmlProductInfo As New DataSet("Products")
-            xmlProductInfo.ReadXml(xmlResult)
+            xmlProductInfo.ReadXml(reader)
             ErrorCheck = "13"
 
             ' This numbers sub-items under their billed item. A billed row keeps its SNo and
@@ -265,9 +265,9 @@ Public Class LantaRia
             ' Totals are taken from every Product node, sub-items included, not only billed
             ' items. Each node must carry all six attributes read here, or the late-bound
             ' .value call fails.
-            nd = xmlBDoc_Details.DocumentElement.SelectNodes("//BillInfo/Product")
+            ProductNodes = xmlBDoc_Details.DocumentElement.SelectNodes("//BillInfo/Product")
             ErrorCheck = "15"
-            For Each productNode In nd
+            For Each productNode In ProductNodes
                 ' Val returns 0 for text that does not start with a number, and it stops at
                 ' the first character that is not part of one. For example, "12.5x" adds 12.5.
                 TaxAmount = TaxAmount + Val(productNode.Attributes("TaxAmount").value)
@@ -284,19 +284,19 @@ Public Class LantaRia
             report.cellGDisc.Text = String.Format("{0:F2}", PDiscountAmt)
             report.cellGMRP.Text = String.Format("{0:F2}", MRP)
             report.cellGqty.Text = CType(quantity, String)
-            report.cellGROD.Text = xmlnode.Attributes("ROD").Value
+            report.cellGROD.Text = HeaderNode.Attributes("ROD").Value
             ' The grand total is the summed TransactionAmount rounded to a whole number with
             ' Decimal Math.Round, which rounds halves to even. For example, 10.50 shows as
             ' "10.00" and 11.50 shows as "12.00".
             report.cellGrandTotalValue.Text = String.Format("{0:F2}", Math.Round(TransactionAmount))
             ErrorCheck = "17"
-            Dim DCG As New OptionGroup("OptionGroupDescription = 'Bill'", Con)
+            Dim OG_BillFormat As New OptionGroup("OptionGroupDescription = 'Bill'", Con)
             ErrorCheck = "18"
-            Dim DCP As New OptionParameter("ParameterKey = 'BillFormat'", Con)
+            Dim OP_BillFormat As New OptionParameter("ParameterKey = 'BillFormat'", Con)
             ErrorCheck = "19"
             ' Single quotes in the series are doubled because the value is placed inside a
             ' quoted filter expression.
-            Dim gn As New NumberSeries("SeriesName = '" & Replace(Print_TransactionSeries, "'", "''") & "'", Con)
+            Dim MyNSObj As New NumberSeries("SeriesName = '" & Replace(Print_TransactionSeries, "'", "''") & "'", Con)
             '-----------------------------------------------------
             ErrorCheck = "20"
             ' The brand name falls back to StoreName when it is missing or blank. In that case
@@ -377,71 +377,71 @@ Public Class LantaRia
             End If
 
             ErrorCheck = "32"
-            ' The customer block is built only for a non-zero code. It depends on xmlnode1,
+            ' The customer block is built only for a non-zero code. It depends on CustomerNode,
             ' which is set in the lookup above.
             If CustCode <> 0 Then
                 ErrorCheck = "33"
                 ' "To" starts the block and replaces any earlier text in the cell.
                 report.cellCustomerDetails.Text = "To" & vbNewLine
-                If (xmlnode1.Attributes("TitleName")) IsNot Nothing Then
-                    If (Trim(xmlnode1.Attributes("TitleName").Value)) <> "" Then
-                        report.cellCustomerDetails.Text = report.cellCustomerDetails.Text & (xmlnode1.Attributes("TitleName").Value + ".")
+                If (CustomerNode.Attributes("TitleName")) IsNot Nothing Then
+                    If (Trim(CustomerNode.Attributes("TitleName").Value)) <> "" Then
+                        report.cellCustomerDetails.Text = report.cellCustomerDetails.Text & (CustomerNode.Attributes("TitleName").Value + ".")
                     End If
                 End If
                 ErrorCheck = "34"
-                If (xmlnode1.Attributes("CustomerName")) IsNot Nothing Then
-                    If (Trim(xmlnode1.Attributes("CustomerName").Value)) <> "" Then
-                        report.cellCustomerDetails.Text = report.cellCustomerDetails.Text & (xmlnode1.Attributes("CustomerName").Value) & vbNewLine
+                If (CustomerNode.Attributes("CustomerName")) IsNot Nothing Then
+                    If (Trim(CustomerNode.Attributes("CustomerName").Value)) <> "" Then
+                        report.cellCustomerDetails.Text = report.cellCustomerDetails.Text & (CustomerNode.Attributes("CustomerName").Value) & vbNewLine
                     End If
                 End If
                 ErrorCheck = "35"
-                If (xmlnode1.Attributes("CAAddress1")) IsNot Nothing Then
-                    If (Trim(xmlnode1.Attributes("CAAddress1").Value)) <> "" Then
-                        report.cellCustomerDetails.Text = report.cellCustomerDetails.Text & (xmlnode1.Attributes("CAAddress1").Value) & vbNewLine
+                If (CustomerNode.Attributes("CAAddress1")) IsNot Nothing Then
+                    If (Trim(CustomerNode.Attributes("CAAddress1").Value)) <> "" Then
+                        report.cellCustomerDetails.Text = report.cellCustomerDetails.Text & (CustomerNode.Attributes("CAAddress1").Value) & vbNewLine
                     End If
                 End If
                 ErrorCheck = "36"
-                If (xmlnode1.Attributes("CAAddress2")) IsNot Nothing Then
-                    If (Trim(xmlnode1.Attributes("CAAddress2").Value)) <> "" Then
-                        report.cellCustomerDetails.Text = report.cellCustomerDetails.Text & (xmlnode1.Attributes("CAAddress2").Value) & vbNewLine
+                If (CustomerNode.Attributes("CAAddress2")) IsNot Nothing Then
+                    If (Trim(CustomerNode.Attributes("CAAddress2").Value)) <> "" Then
+                        report.cellCustomerDetails.Text = report.cellCustomerDetails.Text & (CustomerNode.Attributes("CAAddress2").Value) & vbNewLine
                     End If
                 End If
                 ErrorCheck = "37"
-                If (xmlnode1.Attributes("CAAddress3")) IsNot Nothing Then
-                    If (Trim(xmlnode1.Attributes("CAAddress3").Value)) <> "" Then
-                        report.cellCustomerDetails.Text = report.cellCustomerDetails.Text & (xmlnode1.Attributes("CAAddress3").Value) & vbNewLine
+                If (CustomerNode.Attributes("CAAddress3")) IsNot Nothing Then
+                    If (Trim(CustomerNode.Attributes("CAAddress3").Value)) <> "" Then
+                        report.cellCustomerDetails.Text = report.cellCustomerDetails.Text & (CustomerNode.Attributes("CAAddress3").Value) & vbNewLine
                     End If
                 End If
                 ErrorCheck = "38"
-                If (xmlnode1.Attributes("CACityName")) IsNot Nothing Then
-                    If (Trim(xmlnode1.Attributes("CACityName").Value)) <> "" Then
-                        report.cellCustomerDetails.Text = report.cellCustomerDetails.Text & (xmlnode1.Attributes("CACityName").Value)
+                If (CustomerNode.Attributes("CACityName")) IsNot Nothing Then
+                    If (Trim(CustomerNode.Attributes("CACityName").Value)) <> "" Then
+                        report.cellCustomerDetails.Text = report.cellCustomerDetails.Text & (CustomerNode.Attributes("CACityName").Value)
                         ErrorCheck = "39"
                         ' The pin code is shown only when a city is shown. The city line
                         ' always ends with a new line.
-                        If xmlnode1.Attributes("CAPinCode") IsNot Nothing AndAlso Trim(xmlnode1.Attributes("CAPinCode").Value) <> "" Then
-                            report.cellCustomerDetails.Text = report.cellCustomerDetails.Text & " - " & (xmlnode1.Attributes("CAPinCode").Value) & vbNewLine
+                        If CustomerNode.Attributes("CAPinCode") IsNot Nothing AndAlso Trim(CustomerNode.Attributes("CAPinCode").Value) <> "" Then
+                            report.cellCustomerDetails.Text = report.cellCustomerDetails.Text & " - " & (CustomerNode.Attributes("CAPinCode").Value) & vbNewLine
                         Else
                             report.cellCustomerDetails.Text = report.cellCustomerDetails.Text & vbNewLine
                         End If
                         ErrorCheck = "40"
                     End If
                 End If
-                If (xmlnode1.Attributes("CALandLine")) IsNot Nothing Then
-                    If (Trim(xmlnode1.Attributes("CALandLine").Value)) <> "" Then
-                        report.cellCustomerDetails.Text = report.cellCustomerDetails.Text & "Phone : " & (xmlnode1.Attributes("CALandLine").Value) & vbNewLine
+                If (CustomerNode.Attributes("CALandLine")) IsNot Nothing Then
+                    If (Trim(CustomerNode.Attributes("CALandLine").Value)) <> "" Then
+                        report.cellCustomerDetails.Text = report.cellCustomerDetails.Text & "Phone : " & (CustomerNode.Attributes("CALandLine").Value) & vbNewLine
                     End If
                 End If
                 ErrorCheck = "41"
-                If (xmlnode1.Attributes("CAMobile")) IsNot Nothing Then
-                    If (Trim(xmlnode1.Attributes("CAMobile").Value)) <> "" Then
-                        report.cellCustomerDetails.Text = report.cellCustomerDetails.Text & "Mobile : " & (xmlnode1.Attributes("CAMobile").Value) & vbNewLine
+                If (CustomerNode.Attributes("CAMobile")) IsNot Nothing Then
+                    If (Trim(CustomerNode.Attributes("CAMobile").Value)) <> "" Then
+                        report.cellCustomerDetails.Text = report.cellCustomerDetails.Text & "Mobile : " & (CustomerNode.Attributes("CAMobile").Value) & vbNewLine
                     End If
                 End If
                 ErrorCheck = "42"
-                If (xmlnode1.Attributes("CAEmail")) IsNot Nothing Then
-                    If (Trim(xmlnode1.Attributes("CAEmail").Value)) <> "" Then
-                        report.cellCustomerDetails.Text = report.cellCustomerDetails.Text & "Email : " & (xmlnode1.Attributes("CAEmail").Value) & vbNewLine
+                If (CustomerNode.Attributes("CAEmail")) IsNot Nothing Then
+                    If (Trim(CustomerNode.Attributes("CAEmail").Value)) <> "" Then
+                        report.cellCustomerDetails.Text = report.cellCustomerDetails.Text & "Email : " & (CustomerNode.Attributes("CAEmail").Value) & vbNewLine
                     End If
                 End If
             End If
@@ -452,32 +452,32 @@ Public Class LantaRia
             ErrorCheck = "44"
             report.cellInvoiceNo.Text = InvoiceNo
             ErrorCheck = "45"
-            Dim strAlphaAwbNo As String = ""
-            Dim alphaAwbNo As String = ""
+            Dim OrderReferenceNo As String = ""
+            Dim strAwarenessSourceCode As String = ""
 
             ' OrderReference is expected in the form "source;awb". Only the first two parts
             ' are used.
-            If xmlnode.Attributes("OrderReference") IsNot Nothing Then
-                If Trim(xmlnode.Attributes("OrderReference").Value) <> "" Then
-                    strAlphaAwbNo = xmlnode.Attributes("OrderReference").Value
+            If HeaderNode.Attributes("OrderReference") IsNot Nothing Then
+                If Trim(HeaderNode.Attributes("OrderReference").Value) <> "" Then
+                    OrderReferenceNo = HeaderNode.Attributes("OrderReference").Value
                 End If
             End If
 
             ErrorCheck = "46"
             Try
-                If strAlphaAwbNo <> "" Then
+                If OrderReferenceNo <> "" Then
                     ' Spaces are removed before splitting. For example, "X ; 123" becomes
                     ' "X;123", giving source "X" and AWB "123". With fewer than two parts,
                     ' both stay blank.
-                    strAlphaAwbNo = strAlphaAwbNo.Replace(" ", "")
-                    Dim arralphawbno As String() = strAlphaAwbNo.Split(";"c)
-                    If arralphawbno.Length > 1 Then
-                        alphaAwbNo = arralphawbno(0)
-                        AWBNo = arralphawbno(1)
+                    OrderReferenceNo = OrderReferenceNo.Replace(" ", "")
+                    Dim OrdRef As String() = OrderReferenceNo.Split(";"c)
+                    If OrdRef.Length > 1 Then
+                        strAwarenessSourceCode = OrdRef(0)
+                        AWBNo = OrdRef(1)
                         report.cellAWBNo.Text = AWBNo
                     End If
                 End If
-            Catch aegt As Exception
+            Catch ex As Exception
 
             End Try
             ErrorCheck = "47"
@@ -489,37 +489,37 @@ Public Class LantaRia
             ' destination and order-source cells are left blank and no error is raised.
             Try
                 ' The BillDate text is written as yyyy-MM-dd, whatever the current thread culture.
-                T = New DCHeaderOtherInfo("StoreCode = " & CStr(StoreCode) & " AND BillSeries='" & Replace(Me.Print_TransactionSeries, "'", "''") & _
+                OtherInfo = New DCHeaderOtherInfo("StoreCode = " & CStr(StoreCode) & " AND BillSeries='" & Replace(Me.Print_TransactionSeries, "'", "''") & _
                                                               "' AND BillDate='" & Format(Me.Print_TransactionDate, "yyyy-MM-dd") & _
                                                               "' AND BillNumber='" & CStr(Me.Print_TransactionNumber) & "' ", Con)
                 ErrorCheck = "52"
                 ' A zero code means no value, and the lookup is skipped. Each lookup below
                 ' catches its own errors, so one missing code does not stop the others.
-                If (T.DocByCode <> 0) Then
+                If (OtherInfo.DocByCode <> 0) Then
                     Try
-                        Dim DocType As New DocBy("DocByCode=" & CStr(T.DocByCode), Con)
+                        Dim DocType As New DocBy("DocByCode=" & CStr(OtherInfo.DocByCode), Con)
                         report.cellDocTh.Text = DocType.DocByName
-                    Catch ed As DocByNotFoundException
+                    Catch ex As DocByNotFoundException
                     Catch ex As Exception
                     End Try
                 End If
                 ErrorCheck = "53"
-                If T.Destination <> 0 Then
+                If OtherInfo.Destination <> 0 Then
                     Try
-                        Dim ObjDestination As New Area("AreaCode=" & CStr(T.Destination), Con)
+                        Dim ObjDestination As New Area("AreaCode=" & CStr(OtherInfo.Destination), Con)
                         report.cellDestinations.Text = ObjDestination.AreaName
-                    Catch ehn As AreaNotFoundException
+                    Catch ex As AreaNotFoundException
                     Catch ex As Exception
                     End Try
                 End If
                 ErrorCheck = "54"
-                If alphaAwbNo <> "" Then
+                If strAwarenessSourceCode <> "" Then
                     Try
                         ' The source code is quoted after its single quotes are doubled,
                         ' because it is text taken from OrderReference.
-                        Dim myAwarenessSource As New AwarenessSource("AwarenessSourceCode='" & Replace(alphaAwbNo, "'", "''") & "'", Con)
+                        Dim myAwarenessSource As New AwarenessSource("AwarenessSourceCode='" & Replace(strAwarenessSourceCode, "'", "''") & "'", Con)
                         report.cellOrderThrough.Text = myAwarenessSource.AwarenessSourceDescription
-                    Catch ecd As AwarenessSourceNotFoundException
+                    Catch ex As AwarenessSourceNotFoundException
                     Catch ex As Exception
                     End Try
                 End If
@@ -529,9 +529,9 @@ Public Class LantaRia
 
             End Try
 
-            If xmlnode.Attributes("AdditionalInformation") IsNot Nothing Then
-                If Trim(xmlnode.Attributes("AdditionalInformation").Value) <> "" Then
-                    report.cellAddInfo.Text = xmlnode.Attributes("AdditionalInformation").Value
+            If HeaderNode.Attributes("AdditionalInformation") IsNot Nothing Then
+                If Trim(HeaderNode.Attributes("AdditionalInformation").Value) <> "" Then
+                    report.cellAddInfo.Text = HeaderNode.Attributes("AdditionalInformation").Value
                 End If
             End If
             ErrorCheck = "56"
@@ -569,7 +569,7 @@ Public Class LantaRia
             report.celltotal.DataBindings.Add("Text", xmlProductInfo, "Product.TransactionAmount", PrecisionForReports)
 
             'For PDF Printing -START
-            report.XrSubreport1.ReportSource = report3
+            report.XrSubreport1.ReportSource = DispatchReport
             'For PDF Printing -END
             ErrorCheck = "60"
 

@@ -107,7 +107,7 @@ Public Class LantaRiaSub
 
     Private Con As DbConnection
     Private ParamTable As Hashtable
-    Private T As DCHeaderOtherInfo
+    Private OtherInfo As DCHeaderOtherInfo
     Private ErrorCheck As String
 
     ''' <summary>
@@ -120,8 +120,8 @@ Public Class LantaRiaSub
         Dim CustomerDOMDoc As XmlDocument
         Dim CustomerInfoStr As String
 
-        Dim tmpSNo As Integer
-        Dim FS As String
+        Dim lastsno As Integer
+        Dim InvoiceNo As String
 
         Dim CustomerCopyHeaderInfoStr As String
         Dim CustomerCopyHeaderInfoDOMDoc As XmlDocument
@@ -129,10 +129,10 @@ Public Class LantaRiaSub
         Dim CustomerCopyDetailInfoStr As String
         Dim CustomerCopyDetailInfoDOMDoc As XmlDocument
 
-        Dim ProductNode As XmlNodeList
+        Dim ProductNodes As XmlNodeList
         Dim products As DataSet
         Dim reader As StringReader
-        Dim ProductRows As DataRow
+        Dim ProductRow As DataRow
         Dim StoreDetailsStr As String
         Dim StoreDOMDoc As XmlDocument
 
@@ -146,10 +146,10 @@ Public Class LantaRiaSub
         Dim OrdRef() As String
         Dim strAwarenessSourceCode, strAWBNo, OrderReferenceNo As String
 
-        Dim cellTax, cellTotal As Decimal
-        Dim cellDisc, cellPrice, cellMrp As Double
-        Dim cellQuantity As Double
-        Dim tmpSq As Integer
+        Dim TaxAmount, TransactionAmount As Decimal
+        Dim PDiscountAmt, GrossPrice, MRP As Double
+        Dim quantity As Double
+        Dim secondindex As Integer
 
         Try
 
@@ -178,7 +178,7 @@ Public Class LantaRiaSub
             ParamTable.Add("SCode", StoreCode)
 
             ' Added for displaying Actual Bill Series separately
-            FS = Print_TransactionSeries & Print_TransactionNumber
+            InvoiceNo = Print_TransactionSeries & Print_TransactionNumber
 
             ' The same parameter table and the argument 2 are passed to both the header call and
             ' the detail call, so both read the same bill.
@@ -255,13 +255,13 @@ Public Class LantaRiaSub
             ' the last billed row. For example, billed SNo 3 followed by two non-billed rows gives
             ' "3", "3.1" and "3.2". This depends on the row order from the detail XML. Non-billed
             ' rows that come before any billed row become "0.1", "0.2" and so on.
-            For Each ProductRows In products.Tables(0).Rows
-                If ProductRows("IsBilledItem") Then
-                    tmpSNo = ProductRows("SNo")
-                    tmpSq = 0
+            For Each ProductRow In products.Tables(0).Rows
+                If ProductRow("IsBilledItem") Then
+                    lastsno = ProductRow("SNo")
+                    secondindex = 0
                 Else
-                    tmpSq = tmpSq + 1
-                    ProductRows("SNo") = CStr(tmpSNo) & "." & CStr(tmpSq)
+                    secondindex = secondindex + 1
+                    ProductRow("SNo") = CStr(lastsno) & "." & CStr(secondindex)
                 End If
             Next
             ErrorCheck = "14"
@@ -269,31 +269,31 @@ Public Class LantaRiaSub
             ' renumbering has no effect on them. Non-billed Product nodes are counted as well.
             ' Every Product node must carry all six attributes, or the late-bound .value call
             ' raises.
-            ProductNode = CustomerCopyDetailInfoDOMDoc.DocumentElement.SelectNodes("//BillInfo/Product")
+            ProductNodes = CustomerCopyDetailInfoDOMDoc.DocumentElement.SelectNodes("//BillInfo/Product")
             ErrorCheck = "15"
-            For Each GridProductRows As Object In ProductNode
+            For Each productNode As Object In ProductNodes
                 ' Val reads leading numeric text and ignores the rest. "12.50abc" gives 12.5, and
                 ' an empty value gives 0, so malformed amounts do not raise here.
-                cellTax += Val(GridProductRows.Attributes("TaxAmount").value)
-                cellTotal += Val(GridProductRows.Attributes("TransactionAmount").value)
-                cellQuantity += Val(GridProductRows.Attributes("Quantity").value())
-                cellPrice += Val(GridProductRows.Attributes("GrossAmount").value())
-                cellMrp += Val(GridProductRows.Attributes("MRP").value())
-                cellDisc += Val(GridProductRows.Attributes("PDiscountAmt").value())
+                TaxAmount += Val(productNode.Attributes("TaxAmount").value)
+                TransactionAmount += Val(productNode.Attributes("TransactionAmount").value)
+                quantity += Val(productNode.Attributes("Quantity").value())
+                GrossPrice += Val(productNode.Attributes("GrossAmount").value())
+                MRP += Val(productNode.Attributes("MRP").value())
+                PDiscountAmt += Val(productNode.Attributes("PDiscountAmt").value())
             Next
             ErrorCheck = "16"
 
-            rpt.cellGtax.Text = String.Format("{0:F2}", cellTax)
-            rpt.cellGtotal.Text = String.Format("{0:F2}", cellTotal)
-            rpt.cellGprice.Text = String.Format("{0:F2}", cellPrice)
-            rpt.cellGDisc.Text = String.Format("{0:F2}", cellDisc)
-            rpt.cellGMRP.Text = String.Format("{0:F2}", cellMrp)
-            rpt.cellGqty.Text = cellQuantity
+            rpt.cellGtax.Text = String.Format("{0:F2}", TaxAmount)
+            rpt.cellGtotal.Text = String.Format("{0:F2}", TransactionAmount)
+            rpt.cellGprice.Text = String.Format("{0:F2}", GrossPrice)
+            rpt.cellGDisc.Text = String.Format("{0:F2}", PDiscountAmt)
+            rpt.cellGMRP.Text = String.Format("{0:F2}", MRP)
+            rpt.cellGqty.Text = quantity
             ' ROD is copied verbatim from the header and must be present on it.
             rpt.cellGROD.Text = CustomerCopyHeaderInfoSection.Attributes("ROD").Value
             ' Math.Round on a Decimal rounds half to even. A total of 100.50 prints "100.00", and
             ' 101.50 prints "102.00".
-            rpt.cellGrandTotalValue.Text = String.Format("{0:F2}", System.Math.Round(cellTotal))
+            rpt.cellGrandTotalValue.Text = String.Format("{0:F2}", System.Math.Round(TransactionAmount))
 
             ErrorCheck = "17"
 
@@ -479,9 +479,9 @@ Public Class LantaRiaSub
 
             ErrorCheck = "44"
 
-            ' FS joins series and number with no separator. For example, series "DC" and number
+            ' InvoiceNo joins series and number with no separator. For example, series "DC" and number
             ' 125 give "DC125".
-            rpt.cellInvoiceNo.Text = FS
+            rpt.cellInvoiceNo.Text = InvoiceNo
 
             ErrorCheck = "45"
             OrderReferenceNo = ""
@@ -516,25 +516,25 @@ Public Class LantaRiaSub
             ' Any failure while reading the extra header info is swallowed. Document-through,
             ' destination and order-through are then left blank, and the bill still prints.
             Try
-                T = New DCHeaderOtherInfo("StoreCode = " & StoreCode & " AND BillSeries='" & Replace(Print_TransactionSeries, "'", "''") & "' AND BillDate='" & Format(Print_TransactionDate, "yyyy-MM-dd") & "' AND BillNumber='" & Print_TransactionNumber & "' ", Con)
+                OtherInfo = New DCHeaderOtherInfo("StoreCode = " & StoreCode & " AND BillSeries='" & Replace(Print_TransactionSeries, "'", "''") & "' AND BillDate='" & Format(Print_TransactionDate, "yyyy-MM-dd") & "' AND BillNumber='" & Print_TransactionNumber & "' ", Con)
                 ErrorCheck = "52"
 
                 ' A code of 0 means none is set. A lookup that is not found, or any other error,
                 ' leaves the cell blank.
-                If T.DocByCode <> 0 Then
+                If OtherInfo.DocByCode <> 0 Then
                     Try
                         Dim DocByObj As DocBy
-                        DocByObj = New DocBy("DocByCode=" & T.DocByCode, Con)
+                        DocByObj = New DocBy("DocByCode=" & OtherInfo.DocByCode, Con)
                         rpt.cellDocTh.Text = DocByObj.DocByName
                     Catch ex As Fennoren.Shopaid.DocByNotFoundException
                     Catch ex As Exception
                     End Try
                 End If
                 ErrorCheck = "53"
-                If T.Destination <> 0 Then
+                If OtherInfo.Destination <> 0 Then
                     Try
                         Dim AreaObj As Area
-                        AreaObj = New Area("AreaCode=" & T.Destination, Con)
+                        AreaObj = New Area("AreaCode=" & OtherInfo.Destination, Con)
                         rpt.cellDestinations.Text = AreaObj.AreaName
                     Catch ex As Fennoren.Shopaid.AreaNotFoundException
                     Catch ex As Exception
